@@ -1,16 +1,5 @@
-Imports System.IO
-Imports ComSwitcher64
-
 Public Class FormsTests
-    Implements IDisposable
-
-    Public Sub New()
-        ResetProgram()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ResetProgram()
-    End Sub
+    Inherits ProgramTest
 
     ' Opens Setup > Customize Labels over a main window whose DTR high label is custom and RTS is high
     Private Function OpenSetup(ByRef frm As frmMain) As frmSetup

@@ -1,18 +1,7 @@
-Imports System.IO
-Imports ComSwitcher64
-
 Public Class MainFormTests
-    Implements IDisposable
+    Inherits ProgramTest
 
     Private ReadOnly mstrLog As String = Environment.GetEnvironmentVariable("MODEMLINES_LOG")
-
-    Public Sub New()
-        ResetProgram()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ResetProgram()
-    End Sub
 
     ' The last line state that the COM port stand-in recorded
     Private Function LastLines() As String

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports ComSwitcher64
-
 ''' <summary>
 ''' Drives the program's forms as a user would, through My.Forms' default instances, as the program
 ''' creates them.
@@ -44,12 +41,22 @@ Public Module Ui
         tmr.Dispose()
         Return strCaption
     End Function
+End Module
 
-    ' Fresh defaults before a test; no form left open after it
-    Public Sub ResetProgram()
+''' <summary>
+''' Each test starts from the default settings and leaves no form open.
+''' </summary>
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Protected Sub New()
+        Dispose()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
         For Each frmOpen As Form In Application.OpenForms.Cast(Of Form).ToArray()
             frmOpen.Close()
         Next
         ComSwitcher64.My.MySettings.Default.Reset()
     End Sub
-End Module
+End Class
