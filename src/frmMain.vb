@@ -370,7 +370,15 @@ Public Class frmMain
         If sPort.IsOpen = False Then
             ' The styling and the locked combo box below follow only after Open returns. While the
             ' port is open the combo box stays disabled, so PortName can't change under it.
-            sPort.Open()
+            ' A port in use or removed is reported and Switch OFF stays selected.
+            Try
+                sPort.Open()
+            Catch ex As Exception When TypeOf ex Is UnauthorizedAccessException OrElse TypeOf ex Is System.IO.IOException
+                MessageBox.Show("Unable to open " & sPort.PortName & "!" & vbNewLine & ex.Message, _
+                    "Port open error...", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                rdoClosePort.Checked = True
+                Exit Sub
+            End Try
 
             'Style the label for open port
             stalblActivePort.Font = New Font(stalblActivePort.Font, FontStyle.Bold) 'set bold font

@@ -77,6 +77,14 @@ Public Class MainFormTests
         Assert.Equal("Disabled", frm.stalblPortStatus.Text)
         Assert.False(frm.stalblPortStatus.Font.Bold)
         Assert.True(frm.cboComPort.Enabled)
+
+        ' A listed port with no device behind it, as when it was removed, is reported and stays off
+        PickPort(frm, "COM5")
+        Assert.Equal("Port open error...", CloseMessageBox(Sub() ClickOn(frm.rdoOpenPort)))
+        Assert.False(frm.sPort.IsOpen)
+        Assert.True(frm.rdoClosePort.Checked)
+        Assert.Equal("Disabled", frm.stalblPortStatus.Text)
+        Assert.True(frm.cboComPort.Enabled)
     End Sub
 
     <Fact>
